@@ -12,22 +12,22 @@ Module FileClassifier
             about.Close()
             NewRule.Close()
             DragFile.Close()
-            main.Close()
+            MainForm.Close()
     End Function
     Public Function GetRule()
         Dim i As Integer
-        main.ListBox_Class.Items.Clear()
+        MainForm.ListBox_Class.Items.Clear()
         ClassCout = OperateINI.GetINI("ClassCout", "Number", "", Application.StartupPath & "\TypeSetting.ini")
         FileCout = OperateINI.GetINI("FileCout", "Number", "", Application.StartupPath & "\FileData.ini")
         ReDim TypeSetting_Name(ClassCout) '共ClassCount个Class，从0到CC-1,要预留一个用于记录总数
         For i = 0 To ClassCout - 1
             TypeSetting_Name(i) = OperateINI.GetINI("Class" & i, "ClassName", "", Application.StartupPath & "\TypeSetting.ini")
-            main.ListBox_Class.Items.Add(TypeSetting_Name(i))
+            MainForm.ListBox_Class.Items.Add(TypeSetting_Name(i))
         Next
         ' Class0 is selected and shown first, so at least one rule must exist here.
-        main.ListBox_Class.SelectedIndex = 0
-        main.Label_FileType.Text = OperateINI.GetINI("Class0", "FileType", "", Application.StartupPath & "\TypeSetting.ini")
-        main.Label_FilePath.Text = OperateINI.GetINI("Class0", "FilePath", "", Application.StartupPath & "\TypeSetting.ini")
+        MainForm.ListBox_Class.SelectedIndex = 0
+        MainForm.Label_FileType.Text = OperateINI.GetINI("Class0", "FileType", "", Application.StartupPath & "\TypeSetting.ini")
+        MainForm.Label_FilePath.Text = OperateINI.GetINI("Class0", "FilePath", "", Application.StartupPath & "\TypeSetting.ini")
     End Function
     Public Function AddRule(ByVal ClassName As String, ByVal FileType As String, ByVal FilePath As String)
         ' Writes the rule at index ClassCout, e.g. count 3 writes Class3 and sets Number to 4. The
