@@ -5,9 +5,13 @@ Public Class DragFile
         End If
     End Sub
 
+    ' Mono raises DragEnter again for the same drag while a message of the running sort is open.
+    Private Sorting As Boolean
+
     Private Sub DragFile_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Me.DragEnter
         ' Files are sorted as soon as a drag carrying them enters the window, before any drop.
-        If e.Data.GetDataPresent(DataFormats.FileDrop) Then
+        If e.Data.GetDataPresent(DataFormats.FileDrop) And Not Sorting Then
+            Sorting = True
             Dim files() As String '拖动到窗口的文件
             Dim ii As Integer
             files = e.Data.GetData(DataFormats.FileDrop)
@@ -17,6 +21,7 @@ Public Class DragFile
                 FileToMove(ii) = files(ii)
                 Call ClassFile(FileToMove(ii))
             Next
+            Sorting = False
         End If
     End Sub
 
