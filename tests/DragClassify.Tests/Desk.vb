@@ -1,6 +1,6 @@
 Imports System.Reflection
 
-<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+<Assembly: CollectionBehavior(MaxParallelThreads:=1)>
 
 ' The program's data files and forms as the program joins them, and a hand for its dialogs.
 Public MustInherit Class Desk
@@ -32,11 +32,16 @@ Public MustInherit Class Desk
         Return Text
     End Function
 
+    ' Setting.ini with TagAllTime, EyeCare and FaceCare.
+    Protected Shared Function Settings(ByVal Tag As Integer, ByVal Eye As Integer, ByVal Face As Integer) As String
+        Return "[DragClassify]" & vbLf & "TagAllTime=" & Tag & vbLf & "[Health]" & vbLf & "EyeCare=" & Eye & vbLf & "FaceCare=" & Face
+    End Function
+
     ' Writes the data files, then loads MainForm as My.Forms makes it, as the program starts.
-    Protected Shared Function Start(ByVal TypeSetting As String, Optional ByVal FileData As String = "[FileCout]" & vbLf & "Number=0", Optional ByVal Setting As String = "[DragClassify]" & vbLf & "TagAllTime=0" & vbLf & "[Health]" & vbLf & "EyeCare=0" & vbLf & "FaceCare=0") As MainForm
+    Protected Shared Function Start(ByVal TypeSetting As String, Optional ByVal FileData As String = "[FileCout]" & vbLf & "Number=0", Optional ByVal Setting As String = Nothing) As MainForm
         File.WriteAllText(Data("TypeSetting.ini"), TypeSetting)
         File.WriteAllText(Data("FileData.ini"), FileData)
-        File.WriteAllText(Data("Setting.ini"), Setting)
+        File.WriteAllText(Data("Setting.ini"), If(Setting, Settings(0, 0, 0)))
         Return Restart()
     End Function
 
@@ -78,11 +83,16 @@ Public MustInherit Class Desk
         Raise(Forms.DragFile, "OnDragDrop", Drag)
     End Sub
 
-    ' Runs Act and answers each modal window it opens with OK; gives "title: text" of each, in order.
-    Protected Shared Function Answers(ByVal Act As Action) As List(Of String)
+    ' Runs Act and answers each modal window it opens with OK; Meanwhile runs while the first is open.
+    ' Gives "title: text" of each, in order.
+    Protected Shared Function Answers(ByVal Act As Action, Optional ByVal Meanwhile As Action = Nothing) As List(Of String)
         Dim Texts As New List(Of String)
         Dim Hand As New Timer With {.Interval = 50}
         AddHandler Hand.Tick, Sub()
+                                  If Meanwhile IsNot Nothing AndAlso Application.OpenForms.Cast(Of Form).Any(Function(Open) Open.Modal) Then
+                                      Forms.DragFile.BeginInvoke(Meanwhile)
+                                      Meanwhile = Nothing
+                                  End If
                                   For Each Box As Form In Application.OpenForms.Cast(Of Form).Where(Function(Open) Open.Modal AndAlso Open.Visible).ToList()
                                       Dim Text As FieldInfo = Box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
                                       If Text Is Nothing Then
