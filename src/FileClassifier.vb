@@ -9,6 +9,8 @@ Module FileClassifier
             ' Cleared first so the Closing handler of DragFile lets it close instead of
             ' cancelling.
             ExitLock = False
+            ' Mono's shown tray icon keeps the program from ending unless it is hidden before its form closes.
+            MainForm.NotifyIcon1.Visible = False
             about.Close()
             NewRule.Close()
             DragFile.Close()

@@ -83,8 +83,11 @@ Public Class SettingTests
         Main.Button_About.PerformClick()
         Main.Button_Exit.PerformClick()
         Assert.Empty(Application.OpenForms)
-        Restart().退出ToolStripMenuItem.PerformClick()
+        Assert.False(Main.NotifyIcon1.Visible)
+        Main = Restart()
+        Main.退出ToolStripMenuItem.PerformClick()
         Assert.Empty(Application.OpenForms)
+        Assert.False(Main.NotifyIcon1.Visible)
     End Sub
 
     <Fact>
