@@ -1,15 +1,15 @@
 Public Class DragFile
-    Private Sub DragFile_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Me.DragDrop
+    Private Sub DragFile_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Me.DragEnter
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then
             e.Effect = DragDropEffects.All
         End If
     End Sub
 
-    ' Mono raises DragEnter again for the same drag while a message of the running sort is open.
+    ' Mono hands the window a drop, even of a new drag, while a message of the running sort is open.
     Private Sorting As Boolean
 
-    Private Sub DragFile_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Me.DragEnter
-        ' Files are sorted as soon as a drag carrying them enters the window, before any drop.
+    Private Sub DragFile_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Me.DragDrop
+        ' Files are sorted once a drag carrying them is dropped on the window.
         If e.Data.GetDataPresent(DataFormats.FileDrop) And Not Sorting Then
             Sorting = True
             Dim files() As String '拖动到窗口的文件

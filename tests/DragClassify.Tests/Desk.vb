@@ -76,11 +76,16 @@ Public MustInherit Class Desk
         Return Directory.CreateDirectory(Path.Combine(Root, Name)).FullName
     End Function
 
-    ' Drags the files onto the drop window and drops them there.
-    Protected Shared Sub Drop(ByVal ParamArray Files() As String)
+    ' Drags the files over the drop window; gives the drag, with the effect that the window set.
+    Protected Shared Function Enter(ByVal ParamArray Files() As String) As DragEventArgs
         Dim Drag As New DragEventArgs(New DataObject(DataFormats.FileDrop, Files), 0, 0, 0, DragDropEffects.All, DragDropEffects.None)
         Raise(Forms.DragFile, "OnDragEnter", Drag)
-        Raise(Forms.DragFile, "OnDragDrop", Drag)
+        Return Drag
+    End Function
+
+    ' Drags the files onto the drop window and drops them there.
+    Protected Shared Sub Drop(ByVal ParamArray Files() As String)
+        Raise(Forms.DragFile, "OnDragDrop", Enter(Files))
     End Sub
 
     ' Runs Act and answers each modal window it opens with OK; Meanwhile runs while the first is open.

@@ -7,6 +7,8 @@ Public Class SortTests
         Dim Pics = Folder("pics"), Docs = Folder("docs")
         Start(Rules("Pictures,jpg/png," & Pics & "\", "Docs,txt/png," & Docs & "\"))
         Dim A = Touch("a.png"), B = Touch("b.txt")
+        Assert.Equal(DragDropEffects.All, Enter(A, B).Effect)
+        Assert.True(File.Exists(A) And File.Exists(B))
         Assert.Empty(Answers(Sub() Drop(A, B)))
         Assert.True(File.Exists(Path.Combine(Pics, "a.png")) And File.Exists(Path.Combine(Docs, "b.txt")))
         Assert.False(File.Exists(A) Or File.Exists(B))
@@ -24,7 +26,7 @@ Public Class SortTests
     End Sub
 
     <Fact>
-    Public Sub Drop_EnteringAgainWhileItsMessageIsOpen_SortsOnce()
+    Public Sub Drop_AgainWhileItsMessageIsOpen_SortsOnce()
         Start(Rules("Pictures,jpg," & Folder("pics") & ""))
         Dim C = Touch("c.txt")
         Assert.Equal(1, Answers(Sub() Drop(C), Sub() Drop(C)).Count)
