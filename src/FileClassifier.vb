@@ -46,11 +46,11 @@ Module FileClassifier
         FileTypeColl = GetExt(FilePath)
         ' Rules are tried in index order and the first one listing the extension wins.
         For i = 0 To ClassCout - 1
-            ' Extensions are separated by "/", e.g. "jpg/png"; the comparison adds "." and is
-            ' case-sensitive, so ".PNG" does not match.
+            ' Extensions are separated by "/", e.g. "jpg/png"; the comparison adds "." and
+            ' ignores case, so ".PNG" matches "png".
             FileType = Split(OperateINI.GetINI("Class" & i, "FileType", "", Application.StartupPath & "\TypeSetting.ini"), "/")
             For k = 0 To FileType.Length - 1
-                If FileTypeColl = ("." & FileType(k)) Then
+                If LCase(FileTypeColl) = LCase("." & FileType(k)) Then
 
                     FileTarget = OperateINI.GetINI("Class" & i, "FilePath", "", Application.StartupPath & "\TypeSetting.ini")
                     GotIt = True

@@ -109,10 +109,12 @@ Public Class MainForm
             ' The path is wrapped in quotes so a startup folder containing spaces is still read as
             ' one command.
             LocalKey.SetValue("DragClassify", """" & Application.StartupPath & "\DragClassify.exe""")
+            LocalKey.Close()
         Else
             Dim LocalKey As Microsoft.Win32.RegistryKey
             LocalKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE\\microsoft\\windows\\currentversion\\run", True)
             LocalKey.DeleteValue("DragClassify")
+            LocalKey.Close()
         End If
     End Sub
 
