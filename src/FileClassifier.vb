@@ -26,8 +26,8 @@ Module FileClassifier
             TypeSetting_Name(i) = OperateINI.GetINI("Class" & i, "ClassName", "", Application.StartupPath & "\TypeSetting.ini")
             MainForm.ListBox_Class.Items.Add(TypeSetting_Name(i))
         Next
-        ' Class0 is selected and shown first, so at least one rule must exist here.
-        MainForm.ListBox_Class.SelectedIndex = 0
+        ' Class0 is shown first, and selected when a rule exists.
+        If ClassCout > 0 Then MainForm.ListBox_Class.SelectedIndex = 0
         MainForm.Label_FileType.Text = OperateINI.GetINI("Class0", "FileType", "", Application.StartupPath & "\TypeSetting.ini")
         MainForm.Label_FilePath.Text = OperateINI.GetINI("Class0", "FilePath", "", Application.StartupPath & "\TypeSetting.ini")
     End Function

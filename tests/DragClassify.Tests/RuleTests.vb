@@ -80,7 +80,7 @@ Public Class RuleTests
     End Sub
 
     <Fact>
-    Public Sub DeleteRule_ShiftsLaterRulesDown_AndDeletingLastLeavesOthers()
+    Public Sub DeleteRule_ShiftsLaterRulesDown_DeletingLastLeavesOthers_AndTheOnlyOneLeavesNone()
         Dim Main = Start(Rules("A,a,a\", "B,b,b\", "C,c,c\"))
         Main.ListBox_Class.SelectedIndex = 1
         Assert.Equal({"提示: 删除规则完成！"}, Answers(Sub() Main.Button_DeleteRule.PerformClick()))
@@ -91,5 +91,8 @@ Public Class RuleTests
         Answers(Sub() Main.Button_DeleteRule.PerformClick())
         Assert.Equal({"1", "A", "a", "a\"}, {Ini("TypeSetting.ini", "ClassCout", "Number")}.Concat(Rule(0)))
         Assert.Equal({"A"}, Main.ListBox_Class.Items.Cast(Of String).ToArray())
+        Answers(Sub() Main.Button_DeleteRule.PerformClick())
+        Assert.Empty(Main.ListBox_Class.Items)
+        Assert.Empty(Restart().ListBox_Class.Items)
     End Sub
 End Class
