@@ -58,12 +58,13 @@ Module FileClassifier
                 End If
             Next
             If GotIt = True Then  '忘记加这一句造成无限循环，连续监控了20s,导致CPU跑满，发生高温！
-                ' With TagFileLock set, the tag window is shown instead of logging; the move below
-                ' still runs.
+                ' With TagFileLock set, the tag dialog records the file instead; the move below runs
+                ' once the dialog is answered.
                 If TagFileLock = True Then
                     TagFile.Label_FileName.Text = Path.GetFileName(FilePath)
                     TagFile.Label_FilePath.Text = FileTarget
-                    TagFile.Show()
+                    TagFile.TextBox_Tag.Text = ""
+                    TagFile.ShowDialog()
                 Else
                     OperateINI.WriteINI("File" & FileCout, "FileName", Path.GetFileName(FilePath), Application.StartupPath & "\FileData.ini")
                     OperateINI.WriteINI("File" & FileCout, "FilePath", FileTarget, Application.StartupPath & "\FileData.ini")

@@ -88,26 +88,29 @@ Public MustInherit Class Desk
         Raise(Forms.DragFile, "OnDragDrop", Enter(Files))
     End Sub
 
-    ' Runs Act and answers each modal window it opens with OK; Meanwhile runs while the first is open.
-    ' Gives "title: text" of each, in order.
-    Protected Shared Function Answers(ByVal Act As Action, Optional ByVal Meanwhile As Action = Nothing) As List(Of String)
+    ' Runs Act and answers the innermost modal window it opens: a message with OK, another window
+    ' with Answer, or else its OK button. Meanwhile runs while the first is open. Gives "title: text"
+    ' of each message and the title of each other window, in order.
+    Protected Shared Function Answers(ByVal Act As Action, Optional ByVal Meanwhile As Action = Nothing, Optional ByVal Answer As Action(Of Form) = Nothing) As List(Of String)
         Dim Texts As New List(Of String)
         Dim Hand As New Timer With {.Interval = 50}
+        Dim Reply As Action(Of Form) = If(Answer, Sub(Box As Form) CType(Box.AcceptButton, Button).PerformClick())
         AddHandler Hand.Tick, Sub()
                                   If Meanwhile IsNot Nothing AndAlso Application.OpenForms.Cast(Of Form).Any(Function(Open) Open.Modal) Then
                                       Forms.DragFile.BeginInvoke(Meanwhile)
                                       Meanwhile = Nothing
                                   End If
-                                  For Each Box As Form In Application.OpenForms.Cast(Of Form).Where(Function(Open) Open.Modal AndAlso Open.Visible).ToList()
-                                      Dim Text As FieldInfo = Box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                                      If Text Is Nothing Then
-                                          Texts.Add(Box.Text)
-                                          CType(Box.AcceptButton, Button).PerformClick()
-                                      Else
-                                          Texts.Add(Box.Text & ": " & CStr(Text.GetValue(Box)))
-                                          Box.Close()
-                                      End If
-                                  Next
+                                  Dim Box As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(Open) Open.Modal AndAlso Open.Visible)
+                                  If Box Is Nothing Then Return
+                                  Dim Text As FieldInfo = Box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                  If Text Is Nothing Then
+                                      Texts.Add(Box.Text)
+                                      ' Answered after this tick, so a message that the answer opens is answered too.
+                                      Box.BeginInvoke(Reply, Box)
+                                  Else
+                                      Texts.Add(Box.Text & ": " & CStr(Text.GetValue(Box)))
+                                      Box.Close()
+                                  End If
                               End Sub
         Hand.Start()
         Try

@@ -44,28 +44,31 @@ Public Class SortTests
     End Sub
 
     <Fact>
-    Public Sub Drop_WhileAlwaysTagging_ShowsTagDialogAndOkRecordsTheTag()
+    Public Sub Drop_WhileAlwaysTagging_AsksEachFileItsTagAndOkRecordsIt()
         Dim Pics = Folder("pics")
         Start(Rules("Pictures,jpg," & Pics & "\"), Setting:=Settings(1, 0, 0))
-        Drop(Touch("a.jpg"))
-        Assert.True(File.Exists(Path.Combine(Pics, "a.jpg")))
-        Assert.True(Forms.TagFile.Visible)
-        Assert.Equal({"a.jpg", Pics & "\"}, {Forms.TagFile.Label_FileName.Text, Forms.TagFile.Label_FilePath.Text})
-        Forms.TagFile.TextBox_Tag.Text = "trip"
-        Forms.TagFile.OK_Button.PerformClick()
-        Assert.False(Forms.TagFile.Visible)
-        Assert.Equal("1", Ini("FileData.ini", "FileCout", "Number"))
-        Assert.EndsWith("文件：a.jpg(" & Pics & "\)  标签:trip  于" & CStr(Date.Today) & "整理", Restart().Label_SearchFile.Text)
+        Dim Asked As New List(Of String)
+        Answers(Sub() Drop(Touch("a.jpg"), Touch("b.jpg")), Answer:=Sub(Box)
+                                                               Asked.Add(Forms.TagFile.Label_FileName.Text & " " & Forms.TagFile.Label_FilePath.Text & " " & Forms.TagFile.TextBox_Tag.Text)
+                                                               Forms.TagFile.TextBox_Tag.Text = "trip"
+                                                               Forms.TagFile.OK_Button.PerformClick()
+                                                           End Sub)
+        Assert.Equal({"a.jpg " & Pics & "\ ", "b.jpg " & Pics & "\ "}, Asked)
+        Assert.True(File.Exists(Path.Combine(Pics, "a.jpg")) And File.Exists(Path.Combine(Pics, "b.jpg")))
+        Assert.Equal({"2", "a.jpg", "trip"}, {Ini("FileData.ini", "FileCout", "Number"), Ini("FileData.ini", "File0", "FileName"), Ini("FileData.ini", "File0", "Tag")})
+        Assert.EndsWith("文件：b.jpg(" & Pics & "\)  标签:trip  于" & CStr(Date.Today) & "整理", Restart().Label_SearchFile.Text)
     End Sub
 
     <Fact>
     Public Sub TagDialog_EmptyTagWarnsAndRecordsNothing_CancelRecordsEmptyTag()
         Start(Rules("Pictures,jpg," & Folder("pics") & "\"), Setting:=Settings(1, 0, 0))
-        Drop(Touch("a.jpg"))
-        Assert.Equal({"提示: 你没有输入标签呃。。如果不想给这个文件贴标签了请点击 取消 "}, Answers(Sub() Forms.TagFile.OK_Button.PerformClick()))
-        Assert.True(Forms.TagFile.Visible)
-        Assert.Equal("0", Ini("FileData.ini", "FileCout", "Number"))
-        Forms.TagFile.Cancel_Button.PerformClick()
+        Dim Counts As New List(Of String)
+        Dim Seen = Answers(Sub() Drop(Touch("a.jpg")), Answer:=Sub(Box)
+                                                               Counts.Add(Ini("FileData.ini", "FileCout", "Number"))
+                                                               If Counts.Count = 1 Then Forms.TagFile.OK_Button.PerformClick() Else Forms.TagFile.Cancel_Button.PerformClick()
+                                                           End Sub)
+        Assert.Equal({Forms.TagFile.Text, "提示: 你没有输入标签呃。。如果不想给这个文件贴标签了请点击 取消 ", Forms.TagFile.Text}, Seen)
+        Assert.Equal({"0", "0"}, Counts)
         Assert.False(Forms.TagFile.Visible)
         Assert.Equal({"1", "a.jpg", ""}, {Ini("FileData.ini", "FileCout", "Number"), Ini("FileData.ini", "File0", "FileName"), Ini("FileData.ini", "File0", "Tag")})
     End Sub
