@@ -41,16 +41,16 @@ Module FileClassifier
         MsgBox("新建规则完成！", vbOKOnly, "提示")
     End Function
     Public Function ClassFile(ByVal FilePath As String)
-        Dim FileType() As String, FileTypeColl As String, GotIt As Boolean, FileTarget As String, i As Integer, k As Integer
+        Dim FileType() As String, FileExt As String, GotIt As Boolean, FileTarget As String, i As Integer, k As Integer
         GotIt = False
-        FileTypeColl = GetExt(FilePath)
+        FileExt = GetExt(FilePath)
         ' Rules are tried in index order and the first one listing the extension wins.
         For i = 0 To ClassCout - 1
             ' Extensions are separated by "/", e.g. "jpg/png"; the comparison adds "." and
             ' ignores case, so ".PNG" matches "png".
             FileType = Split(OperateINI.GetINI("Class" & i, "FileType", "", Application.StartupPath & "\TypeSetting.ini"), "/")
             For k = 0 To FileType.Length - 1
-                If LCase(FileTypeColl) = LCase("." & FileType(k)) Then
+                If LCase(FileExt) = LCase("." & FileType(k)) Then
 
                     FileTarget = OperateINI.GetINI("Class" & i, "FilePath", "", Application.StartupPath & "\TypeSetting.ini")
                     GotIt = True
