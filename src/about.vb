@@ -1,6 +1,6 @@
 Public Class about
     '窗体点击退出
-    Private Sub about_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyClass.Click
+    Private Sub about_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Click
         ' Only clicks on the bare form close it; clicks on child controls are not routed here.
         Me.Close()
     End Sub
